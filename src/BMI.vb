@@ -56,9 +56,9 @@ Public Class BMI
 
         ' The Integer type rounds the input. After the KG step this holds pounds, e.g. 70 * 2.2046
         ' = 154.32, stored as 154.
-        Dim kg As Integer = Convert.ToDouble(Weight.Text)
+        Dim pounds As Integer = Convert.ToDouble(Weight.Text)
         If weight_type.Text = "KG" Then
-            kg *= 2.2046
+            pounds *= 2.2046
         End If
 
 
@@ -79,7 +79,7 @@ Public Class BMI
         ' Weight is in pounds and height in inches here, so 704.5 converts to kg/m². Example: 154
         ' * 704.5 / (67 * 67) = 24.17. A height of 0 divides to Infinity, which lands in the last
         ' band.
-        bmi_value = kg * 704.5 / (total_inches * total_inches)
+        bmi_value = pounds * 704.5 / (total_inches * total_inches)
         ' The value is rounded to two places before the bands are checked, so nothing falls in the
         ' gaps between 24.99 and 25, 29.99 and 30, or 34.99 and 35.
         bmi_value = Math.Round(bmi_value, 2)
@@ -195,7 +195,7 @@ Public Class BMI
     ''' <summary>
     ''' Pressing Enter in the weight box runs the same calculation as the button.
     ''' </summary>
-    Private Sub Weight_TextChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Weight.KeyDown
+    Private Sub Weight_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Weight.KeyDown
         If e.KeyCode = Keys.Enter Then
             calculate_Click(sender, e)
         End If
